@@ -1,0 +1,6 @@
+Imports Checksum.Adler32
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+End Class
