@@ -36,6 +36,7 @@ Partial Public Class Form1
     chkAdvance3.Tag = 0
     chkAdvance4.Tag = 0
     chkAdvance5.Tag = 0
+    SetAdvance()
 
     RefreshList()
 
