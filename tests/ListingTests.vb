@@ -32,7 +32,7 @@ Public Class ListingTests
     End Sub
 
     <Fact>
-    Public Sub TypedFolderClearsTheListAndRefreshListsIt()
+    Public Sub TypedFolderClearsTheListAndRefreshOrBrowseListsIt()
         Dim Folder As String = NewFolder()
         WriteDat(Folder, "one.dat", "T", "S")
         Using f = Start(Folder)
@@ -44,6 +44,12 @@ Public Class ListingTests
             Assert.True(f.bttnRefreshList.Enabled)
             Assert.Empty(f.lvFiles.Items)
             f.bttnRefreshList.PerformClick()
+            Assert.Equal({"one.dat"}, f.lvFiles.Items.Cast(Of ListViewItem).Select(Function(li) li.Text))
+
+            f.txtMyPath.Text = ""
+            Answer("OK")
+            f.bttnBrowseMyPath.PerformClick()
+            Assert.Equal("Browse For Folder", Seen)
             Assert.Equal({"one.dat"}, f.lvFiles.Items.Cast(Of ListViewItem).Select(Function(li) li.Text))
         End Using
     End Sub
