@@ -35,6 +35,7 @@ Partial Public Class Form1
                 Dim fParts() As String
                 Dim f As String
                 Dim s As String
+                Dim Adv(5) As Integer
                 FNum = FreeFile()
                 FileOpen(FNum, .FileName, OpenMode.Binary)
                 ' In Binary mode FileGet reads as many characters as the string already holds.
@@ -50,7 +51,7 @@ Partial Public Class Form1
                 If [iS].Length > 0 Then
                     ' The flags line is upper-cased and stripped of spaces before it is tested.
                     ' For example, "True, True, 3" becomes "TRUE,TRUE,3". That value checks the
-                    ' field, checks Advance because ",T" follows the first part, and stores 3 in
+                    ' field, checks Advance because ",T" follows the first part, and keeps 3 for
                     ' the tag.
                     f = [iS](0).ToUpper.Replace(" ", "")
                     chkField1.Checked = f.Substring(0, 1) = "T"
@@ -59,14 +60,14 @@ Partial Public Class Form1
                     If fParts.Length > 2 Then
                         ' The third comma part must convert to an Integer, or CInt throws. With
                         ' fewer than three parts the tag falls back to 0.
-                        chkAdvance1.Tag = CInt(fParts(2))
+                        Adv(1) = CInt(fParts(2))
                     Else
-                        chkAdvance1.Tag = 0
+                        Adv(1) = 0
                     End If
                 Else
                     chkField1.Checked = False
                     chkAdvance1.Checked = False
-                    chkAdvance1.Tag = 0
+                    Adv(1) = 0
                 End If
                 If [iS].Length > 1 Then
                     ' A section with fewer lines leaves the remaining text boxes empty. Stale text
@@ -110,14 +111,14 @@ Partial Public Class Form1
                     chkAdvance2.Checked = f.IndexOf(",T") > 0
                     fParts = f.Split(",")
                     If fParts.Length > 2 Then
-                        chkAdvance2.Tag = CInt(fParts(2))
+                        Adv(2) = CInt(fParts(2))
                     Else
-                        chkAdvance2.Tag = 0
+                        Adv(2) = 0
                     End If
                 Else
                     chkField2.Checked = False
                     chkAdvance2.Checked = False
-                    chkAdvance2.Tag = 0
+                    Adv(2) = 0
                 End If
                 If [iS].Length > 1 Then
                     txtF2_1.Text = [iS](1)
@@ -157,14 +158,14 @@ Partial Public Class Form1
                     chkAdvance3.Checked = f.IndexOf(",T") > 0
                     fParts = f.Split(",")
                     If fParts.Length > 2 Then
-                        chkAdvance3.Tag = CInt(fParts(2))
+                        Adv(3) = CInt(fParts(2))
                     Else
-                        chkAdvance3.Tag = 0
+                        Adv(3) = 0
                     End If
                 Else
                     chkField3.Checked = False
                     chkAdvance3.Checked = False
-                    chkAdvance3.Tag = 0
+                    Adv(3) = 0
                 End If
                 If [iS].Length > 1 Then
                     txtF3_1.Text = [iS](1)
@@ -204,14 +205,14 @@ Partial Public Class Form1
                     chkAdvance4.Checked = f.IndexOf(",T") > 0
                     fParts = f.Split(",")
                     If fParts.Length > 2 Then
-                        chkAdvance4.Tag = CInt(fParts(2))
+                        Adv(4) = CInt(fParts(2))
                     Else
-                        chkAdvance4.Tag = 0
+                        Adv(4) = 0
                     End If
                 Else
                     chkField4.Checked = False
                     chkAdvance4.Checked = False
-                    chkAdvance4.Tag = 0
+                    Adv(4) = 0
                 End If
                 If [iS].Length > 1 Then
                     txtF4_1.Text = [iS](1)
@@ -251,17 +252,23 @@ Partial Public Class Form1
                     chkAdvance5.Checked = f.IndexOf(",T") > 0
                     fParts = f.Split(",")
                     If fParts.Length > 2 Then
-                        chkAdvance5.Tag = CInt(fParts(2))
+                        Adv(5) = CInt(fParts(2))
                     Else
-                        chkAdvance5.Tag = 0
+                        Adv(5) = 0
                     End If
                 Else
                     chkField5.Checked = False
                     chkAdvance5.Checked = False
-                    chkAdvance5.Tag = 0
+                    Adv(5) = 0
                 End If
-                ' Runs once every chkAdvance check state and tag has been set from the file, and
-                ' before the Field 5 text boxes are filled.
+                ' The tags are set only once all five check states are loaded, because ticking a box
+                ' renumbers the tags loaded so far. SetAdvance runs before the Field 5 text boxes
+                ' are filled.
+                chkAdvance1.Tag = Adv(1)
+                chkAdvance2.Tag = Adv(2)
+                chkAdvance3.Tag = Adv(3)
+                chkAdvance4.Tag = Adv(4)
+                chkAdvance5.Tag = Adv(5)
                 SetAdvance()
                 If [iS].Length > 1 Then
                     txtF5_1.Text = [iS](1)

@@ -3,9 +3,9 @@ Public Class FieldFileTests
     Public Sub SaveThenOpenRestoresEveryField()
         Dim RenFile As String = Path.Combine(NewFolder(), "sites.ren")
         Using f = Start()
-            Fill(f, 1, True, "North", "South")
-            Fill(f, 3, False, "", "RL")
             Fill(f, 5, True, "a", "b", "c", "d", "e", "f")
+            Fill(f, 3, False, "", "RL")
+            Fill(f, 1, True, "North", "South")
             Answer("Save", RenFile)
             Click(f, f.tbttnSave)
         End Using
@@ -19,11 +19,11 @@ Public Class FieldFileTests
                 Dim Texts = Enumerable.Range(1, 6).Select(Function(k) f.Panel2.Controls.Find("txtF" & i & "_" & k, True)(0).Text)
                 Shown.Add(Field.Checked & "," & Advance.Checked & "," & Advance.Text & "," & String.Join("/", Texts))
             Next
-            Assert.Equal({"True,True,Auto-Advance - 1,North/South////",
+            Assert.Equal({"True,True,Auto-Advance - 2,North/South////",
                           "False,False,Auto-Advance,/////",
                           "True,False,Auto-Advance,/RL////",
                           "False,False,Auto-Advance,/////",
-                          "True,True,Auto-Advance - 2,a/b/c/d/e/f"}, Shown)
+                          "True,True,Auto-Advance - 1,a/b/c/d/e/f"}, Shown)
         End Using
     End Sub
 End Class
