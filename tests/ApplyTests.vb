@@ -1,8 +1,4 @@
 Public Class ApplyTests
-    Private Shared Function Names(ByVal f As DalreMex.Form1) As String()
-        Return f.lvFiles.Items.Cast(Of ListViewItem).Select(Function(li) li.Text).ToArray
-    End Function
-
     Private Shared Function OnDisk(ByVal Folder As String) As String()
         Return Directory.GetFiles(Folder).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n).ToArray
     End Function

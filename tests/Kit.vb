@@ -29,6 +29,10 @@ Module Kit
         Return f
     End Function
 
+    Function Names(ByVal f As DalreMex.Form1) As String()
+        Return f.lvFiles.Items.Cast(Of ListViewItem).Select(Function(li) li.Text).ToArray
+    End Function
+
     ''' <summary>Each row as "name|time|title|subtitle".</summary>
     Function Rows(ByVal f As DalreMex.Form1) As String()
         Dim r As New List(Of String)

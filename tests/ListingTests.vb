@@ -44,13 +44,13 @@ Public Class ListingTests
             Assert.True(f.bttnRefreshList.Enabled)
             Assert.Empty(f.lvFiles.Items)
             f.bttnRefreshList.PerformClick()
-            Assert.Equal({"one.dat"}, f.lvFiles.Items.Cast(Of ListViewItem).Select(Function(li) li.Text))
+            Assert.Equal({"one.dat"}, Names(f))
 
             f.txtMyPath.Text = ""
             Answer("OK")
             f.bttnBrowseMyPath.PerformClick()
             Assert.Equal("Browse For Folder", Seen)
-            Assert.Equal({"one.dat"}, f.lvFiles.Items.Cast(Of ListViewItem).Select(Function(li) li.Text))
+            Assert.Equal({"one.dat"}, Names(f))
         End Using
     End Sub
 
@@ -80,7 +80,7 @@ Public Class ListingTests
             Assert.Equal(3, f.lvFiles.Items.Count)
             Answer("Yes")
             Click(f, f.tbttnDelete)
-            Assert.Equal({"b.dat"}, f.lvFiles.Items.Cast(Of ListViewItem).Select(Function(li) li.Text))
+            Assert.Equal({"b.dat"}, Names(f))
             Assert.Equal(3, Directory.GetFiles(Folder).Length)
         End Using
     End Sub
