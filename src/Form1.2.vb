@@ -144,7 +144,7 @@ Partial Public Class Form1
             If .ShowDialog = DialogResult.OK Then
                 Dim FData As String
                 Dim i, k As Integer
-                ' GetValues skips a section at the very start, so a first line names the file kind.
+                ' The first line names the file kind.
                 FData = "TELNEREX Rename Fields" & vbCrLf
                 For i = 1 To 5
                     FData = FData & "<Field " & i & ">" & vbCrLf

@@ -59,8 +59,9 @@ Partial Public Class Form1
     lvFiles.Items.Clear() 'Clear list.
 
     ' Adding a backslash and then collapsing doubles makes the path end in exactly one separator,
-    ' whether or not the user typed one.
-    MyPath = (txtMyPath.Text & "\").Replace("\\", "\") 'adjust path
+    ' whether or not the user typed one. The first character is kept out of the collapse, so a
+    ' network path keeps its leading double backslash.
+    MyPath = Strings.Left(txtMyPath.Text, 1) & (Mid(txtMyPath.Text, 2) & "\").Replace("\\", "\") 'adjust path
     If Not Directory.Exists(MyPath) Then 'exit the sub if the directory doesn't exist.
       lvFiles.EndUpdate()
       ToolBar1.Enabled = True
@@ -199,9 +200,12 @@ Partial Public Class Form1
 
       ' Needs at least seven dash-separated parts: year, month and day, then part 3 is skipped,
       ' then hour, minute, second. The Mod calls keep TimeSerial in range, so an hour of 25 gives
-      ' 1. With fewer parts the default Date is returned.
-      TD = CDate(CStr(DateSerial(CInt(TraceDate(0)), CInt(TraceDate(1)), CInt(TraceDate(2)))) & " " & CStr(TimeSerial(CInt(CDbl(TraceDate(4)) Mod 24), _
-                                                CInt(CDbl(TraceDate(5)) Mod 60), CInt(CDbl(TraceDate(6)) Mod 60))))
+      ' 1. With fewer parts, or a part that is not a number, the default Date is returned.
+      Try
+        TD = CDate(CStr(DateSerial(CInt(TraceDate(0)), CInt(TraceDate(1)), CInt(TraceDate(2)))) & " " & CStr(TimeSerial(CInt(CDbl(TraceDate(4)) Mod 24), _
+                                                  CInt(CDbl(TraceDate(5)) Mod 60), CInt(CDbl(TraceDate(6)) Mod 60))))
+      Catch ex As Exception
+      End Try
     End If
     Return TD
   End Function
@@ -228,10 +232,10 @@ Partial Public Class Form1
 
     If splitstring.Length = 6 Then
       Try
-        ' Parts 0 to 2 are used as hour, minute and second, and parts 3, 4 and 5 as month, day and
-        ' year. A non-numeric or out-of-range part is caught and leaves "".
-        outputtm = CDate(CStr(TimeSerial(CInt(splitstring(0)), CInt(splitstring(1)), CInt(splitstring(2)))) & " " & _
-                               CStr(DateSerial(CInt(splitstring(5)), CInt(splitstring(3)), CInt(splitstring(4)))))
+        ' Parts 0 to 2 are used as day, month and year, and parts 3, 4 and 5 as hour, minute and
+        ' second. A non-numeric or out-of-range part is caught and leaves "".
+        outputtm = CDate(CStr(TimeSerial(CInt(splitstring(3)), CInt(splitstring(4)), CInt(splitstring(5)))) & " " & _
+                               CStr(DateSerial(CInt(splitstring(2)), CInt(splitstring(1)), CInt(splitstring(0)))))
         ' Formatted with the current culture's date and time pattern.
         build_dtg = outputtm.ToString
       Catch ex As Exception

@@ -54,7 +54,7 @@ Partial Public Class Form1
                     ' field, checks Advance because ",T" follows the first part, and keeps 3 for
                     ' the tag.
                     f = [iS](0).ToUpper.Replace(" ", "")
-                    chkField1.Checked = f.Substring(0, 1) = "T"
+                    chkField1.Checked = f.StartsWith("T")
                     chkAdvance1.Checked = f.IndexOf(",T") > 0
                     fParts = f.Split(",")
                     If fParts.Length > 2 Then
@@ -107,7 +107,7 @@ Partial Public Class Form1
                 [iS] = s.Split(vbCrLf)
                 If [iS].Length > 0 Then
                     f = [iS](0).ToUpper.Replace(" ", "")
-                    chkField2.Checked = f.Substring(0, 1) = "T"
+                    chkField2.Checked = f.StartsWith("T")
                     chkAdvance2.Checked = f.IndexOf(",T") > 0
                     fParts = f.Split(",")
                     If fParts.Length > 2 Then
@@ -154,7 +154,7 @@ Partial Public Class Form1
                 [iS] = s.Split(vbCrLf)
                 If [iS].Length > 0 Then
                     f = [iS](0).ToUpper.Replace(" ", "")
-                    chkField3.Checked = f.Substring(0, 1) = "T"
+                    chkField3.Checked = f.StartsWith("T")
                     chkAdvance3.Checked = f.IndexOf(",T") > 0
                     fParts = f.Split(",")
                     If fParts.Length > 2 Then
@@ -201,7 +201,7 @@ Partial Public Class Form1
                 [iS] = s.Split(vbCrLf)
                 If [iS].Length > 0 Then
                     f = [iS](0).ToUpper.Replace(" ", "")
-                    chkField4.Checked = f.Substring(0, 1) = "T"
+                    chkField4.Checked = f.StartsWith("T")
                     chkAdvance4.Checked = f.IndexOf(",T") > 0
                     fParts = f.Split(",")
                     If fParts.Length > 2 Then
@@ -248,7 +248,7 @@ Partial Public Class Form1
                 [iS] = s.Split(vbCrLf)
                 If [iS].Length > 0 Then
                     f = [iS](0).ToUpper.Replace(" ", "")
-                    chkField5.Checked = f.Substring(0, 1) = "T"
+                    chkField5.Checked = f.StartsWith("T")
                     chkAdvance5.Checked = f.IndexOf(",T") > 0
                     fParts = f.Split(",")
                     If fParts.Length > 2 Then
@@ -331,7 +331,7 @@ Partial Public Class Form1
     Private Function GetValues(ByVal t As String, ByVal Field As String) As String
         Dim start As Integer = t.IndexOf("<" & Field & ">")
         Dim ends As Integer = t.IndexOf("<End " & Field & ">")
-        If ends > start And start > 0 Then
+        If ends > start And start >= 0 Then
             ' Skips the opening tag and the line break after it. For "Field 1": 7 characters + 4 =
             ' 11, which is the 9 characters of "<Field 1>" plus the 2 of CRLF.
             start += Field.Length + 4

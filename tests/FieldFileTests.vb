@@ -24,6 +24,15 @@ Public Class FieldFileTests
                           "True,False,Auto-Advance,/RL////",
                           "False,False,Auto-Advance,/////",
                           "True,True,Auto-Advance - 1,a/b/c/d/e/f"}, Shown)
+
+            ' A file may start with its first section, and may lack the others.
+            File.WriteAllText(RenFile, "<Field 1>" & vbCrLf & "True,False,0" & vbCrLf & "East" & vbCrLf & "<End Field 1>" & vbCrLf)
+            Answer("Open", RenFile)
+            Click(f, f.tbttnOpen)
+            Assert.True(f.chkField1.Checked)
+            Assert.Equal("East", f.txtF1_1.Text)
+            Assert.False(f.chkField5.Checked)
+            Assert.Equal("", f.txtF5_1.Text)
         End Using
     End Sub
 End Class

@@ -12,7 +12,7 @@ Module Kit
     End Function
 
     Sub WriteDat(ByVal Folder As String, ByVal Name As String, ByVal Title As String, ByVal Subtitle As String, _
-                 Optional ByVal Time As String = "10:20:30,05/06/2024")
+                 Optional ByVal Time As String = "06/05/2024,10:20:30")
         File.WriteAllText(Path.Combine(Folder, Name), """GRAPH""" & vbCrLf & """1""" & vbCrLf & """2""" & vbCrLf & _
                           """" & Title & """" & vbCrLf & """" & Subtitle & """" & vbCrLf & """5""" & vbCrLf & _
                           """" & Time & """" & vbCrLf & "1.5,2.5" & vbCrLf)

@@ -7,7 +7,7 @@ Public Class ListingTests
         Dim Help As Boolean = File.Exists(Path.Combine(Folder, "RenameHelp.rtf"))
         Try
             WriteDat(Folder, "start1.dat", "Tower A", "Sector 1")
-            WriteDat(Folder, "start2.dat", "Tower B", "Sector 2", "23:59:58,12/31/2023")
+            WriteDat(Folder, "start2.dat", "Tower B", "Sector 2", "31/12/2023,23:59:58")
             File.WriteAllText(Path.Combine(Folder, "start3.dat"), "not a graph")
             File.WriteAllText(Path.Combine(Folder, "start4.vna"), "DATE=2024-05-06-1-10-20-30" & vbCrLf & "#Title=Site" & vbCrLf & "#Subtitle = Run 2" & vbCrLf)
             If Not Help Then File.Copy("RenameHelp.rtf", Path.Combine(Folder, "RenameHelp.rtf"))
@@ -57,13 +57,14 @@ Public Class ListingTests
     <Fact>
     Public Sub DatesThatDoNotParseLeaveTheTimeBlank()
         Dim Folder As String = NewFolder()
-        WriteDat(Folder, "a.dat", "T", "S", "10:20,05/06/2024")
-        WriteDat(Folder, "b.dat", "T", "S", "xx:20:30,05/06/2024")
+        WriteDat(Folder, "a.dat", "T", "S", "06/05/2024,10:20")
+        WriteDat(Folder, "b.dat", "T", "S", "06/05/2024,xx:20:30")
         File.WriteAllText(Path.Combine(Folder, "c.spa"), "DATE=2024-05-06" & vbCrLf & "#Title=T" & vbCrLf)
+        File.WriteAllText(Path.Combine(Folder, "d.spa"), "DATE=2024-05-xx-1-10-20-30" & vbCrLf & "#Title=T" & vbCrLf)
         Using f = Start(Folder)
             Assert.Equal({"a.dat||T|S", "b.dat||T|S"}, Rows(f))
             f.MenuFilesSPA.PerformClick()
-            Assert.Equal({"c.spa|" & CStr(New Date) & "|T|"}, Rows(f))
+            Assert.Equal({"c.spa|" & CStr(New Date) & "|T|", "d.spa|" & CStr(New Date) & "|T|"}, Rows(f))
         End Using
     End Sub
 
