@@ -4,8 +4,6 @@ Imports System.IO
 Partial Public Class Form1
   Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
   Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     'Initialize the ListView after the InitializeComponent() call
 
@@ -42,8 +40,6 @@ Partial Public Class Form1
 
 
   End Sub
-
-#End Region
 
 #Region "My Routines"
   Private Sub RefreshList()
