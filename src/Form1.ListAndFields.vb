@@ -139,28 +139,28 @@ Partial Public Class Form1
   Private Function LoadFromDATFile(ByRef TraceData As String, ByRef NewItem As ListViewItem) As Boolean
 
     Dim chb As Byte
-    Dim yrtsnl As Long
-    Dim D_scrmbl_key As Integer
-    Dim TraceData_decrypt As String
-    Dim TraceData_dcrptd() As String
+    Dim i As Long
+    Dim KeyIndex As Integer
+    Dim Descrambled As String
+    Dim Lines() As String
 
     ' encode 7 character string to be used as the key for the array scrambling
     Dim key() As Byte = {0, 0, 0, 0, 0, 0, 0}
 
     ' begin decryption:  use key within the character-shifting loop
-    For yrtsnl = 0 To TraceData.Length - 1
-      chb = CByte(Asc(TraceData.Substring(CInt(yrtsnl), 1)))
+    For i = 0 To TraceData.Length - 1
+      chb = CByte(Asc(TraceData.Substring(CInt(i), 1)))
 
       ' do not decrypt the header characters (0-13)
-      If yrtsnl > 13 Then
+      If i > 13 Then
         ' Bytes from index 14 on are combined with the seven key bytes in turn, so byte 14 uses
         ' key(0), byte 20 uses key(6) and byte 21 uses key(0) again.
-        D_scrmbl_key = CInt((yrtsnl - 14) Mod 7)
-        chb = chb Xor key(D_scrmbl_key)
+        KeyIndex = CInt((i - 14) Mod 7)
+        chb = chb Xor key(KeyIndex)
       End If
 
       ' rebuild the scrambled data file
-      TraceData_decrypt = TraceData_decrypt & Chr(chb)
+      Descrambled = Descrambled & Chr(chb)
 
     Next
 
@@ -169,15 +169,15 @@ Partial Public Class Form1
 
     ' Only data that starts with a double quote and GRAPH is listed; anything else returns False
     ' and its row is removed.
-    If (TraceData_decrypt.StartsWith("""GRAPH")) Then
-      TraceData_dcrptd = TraceData_decrypt.Split(ControlChars.Cr)
+    If (Descrambled.StartsWith("""GRAPH")) Then
+      Lines = Descrambled.Split(ControlChars.Cr)
 
       ' At least seven lines are needed to reach index 6.
-      If (TraceData_dcrptd.Length > 6) Then
+      If (Lines.Length > 6) Then
         ' Sub-items must be added in column order: time, title, subtitle.
-        NewItem.SubItems.Add(DATTime(TraceData_dcrptd(6)))
-        NewItem.SubItems.Add(DATStrip(TraceData_dcrptd(3)))
-        NewItem.SubItems.Add(DATStrip(TraceData_dcrptd(4)))
+        NewItem.SubItems.Add(DATTime(Lines(6)))
+        NewItem.SubItems.Add(DATStrip(Lines(3)))
+        NewItem.SubItems.Add(DATStrip(Lines(4)))
         result = True
       End If
     End If

@@ -26,7 +26,7 @@ Partial Public Class Form1
             If .ShowDialog = DialogResult.OK Then
                 Dim FNum As Integer
                 Dim FData As String
-                Dim [iS]() As String
+                Dim Lines() As String
                 Dim fParts() As String
                 Dim f As String
                 Dim s As String
@@ -42,13 +42,13 @@ Partial Public Class Form1
                 ' Passing the String vbCrLf where Split expects Char converts it to its first
                 ' character, so this splits on CR only. It relies on GetValues having already
                 ' replaced CRLF with CR.
-                [iS] = s.Split(vbCrLf)
-                If [iS].Length > 0 Then
+                Lines = s.Split(vbCrLf)
+                If Lines.Length > 0 Then
                     ' The flags line is upper-cased and stripped of spaces before it is tested.
                     ' For example, "True, True, 3" becomes "TRUE,TRUE,3". That value checks the
                     ' field, checks Advance because ",T" follows the first part, and keeps 3 for
                     ' the tag.
-                    f = [iS](0).ToUpper.Replace(" ", "")
+                    f = Lines(0).ToUpper.Replace(" ", "")
                     chkField1.Checked = f.StartsWith("T")
                     chkAdvance1.Checked = f.IndexOf(",T") > 0
                     fParts = f.Split(",")
@@ -64,44 +64,44 @@ Partial Public Class Form1
                     chkAdvance1.Checked = False
                     Adv(1) = 0
                 End If
-                If [iS].Length > 1 Then
+                If Lines.Length > 1 Then
                     ' A section with fewer lines leaves the remaining text boxes empty. Stale text
                     ' from an earlier template is never kept.
-                    txtF1_1.Text = [iS](1)
+                    txtF1_1.Text = Lines(1)
                 Else
                     txtF1_1.Text = ""
                 End If
-                If [iS].Length > 2 Then
-                    txtF1_2.Text = [iS](2)
+                If Lines.Length > 2 Then
+                    txtF1_2.Text = Lines(2)
                 Else
                     txtF1_2.Text = ""
                 End If
-                If [iS].Length > 3 Then
-                    txtF1_3.Text = [iS](3)
+                If Lines.Length > 3 Then
+                    txtF1_3.Text = Lines(3)
                 Else
                     txtF1_3.Text = ""
                 End If
-                If [iS].Length > 4 Then
-                    txtF1_4.Text = [iS](4)
+                If Lines.Length > 4 Then
+                    txtF1_4.Text = Lines(4)
                 Else
                     txtF1_4.Text = ""
                 End If
-                If [iS].Length > 5 Then
-                    txtF1_5.Text = [iS](5)
+                If Lines.Length > 5 Then
+                    txtF1_5.Text = Lines(5)
                 Else
                     txtF1_5.Text = ""
                 End If
-                If [iS].Length > 6 Then
-                    txtF1_6.Text = [iS](6)
+                If Lines.Length > 6 Then
+                    txtF1_6.Text = Lines(6)
                 Else
                     txtF1_6.Text = ""
                 End If
                 ' Fields 2 to 5 repeat the Field 1 steps with their own controls. Keep all five
                 ' blocks in step if the template format changes.
                 s = GetValues(FData, "Field 2")
-                [iS] = s.Split(vbCrLf)
-                If [iS].Length > 0 Then
-                    f = [iS](0).ToUpper.Replace(" ", "")
+                Lines = s.Split(vbCrLf)
+                If Lines.Length > 0 Then
+                    f = Lines(0).ToUpper.Replace(" ", "")
                     chkField2.Checked = f.StartsWith("T")
                     chkAdvance2.Checked = f.IndexOf(",T") > 0
                     fParts = f.Split(",")
@@ -115,40 +115,40 @@ Partial Public Class Form1
                     chkAdvance2.Checked = False
                     Adv(2) = 0
                 End If
-                If [iS].Length > 1 Then
-                    txtF2_1.Text = [iS](1)
+                If Lines.Length > 1 Then
+                    txtF2_1.Text = Lines(1)
                 Else
                     txtF2_1.Text = ""
                 End If
-                If [iS].Length > 2 Then
-                    txtF2_2.Text = [iS](2)
+                If Lines.Length > 2 Then
+                    txtF2_2.Text = Lines(2)
                 Else
                     txtF2_2.Text = ""
                 End If
-                If [iS].Length > 3 Then
-                    txtF2_3.Text = [iS](3)
+                If Lines.Length > 3 Then
+                    txtF2_3.Text = Lines(3)
                 Else
                     txtF2_3.Text = ""
                 End If
-                If [iS].Length > 4 Then
-                    txtF2_4.Text = [iS](4)
+                If Lines.Length > 4 Then
+                    txtF2_4.Text = Lines(4)
                 Else
                     txtF2_4.Text = ""
                 End If
-                If [iS].Length > 5 Then
-                    txtF2_5.Text = [iS](5)
+                If Lines.Length > 5 Then
+                    txtF2_5.Text = Lines(5)
                 Else
                     txtF2_5.Text = ""
                 End If
-                If [iS].Length > 6 Then
-                    txtF2_6.Text = [iS](6)
+                If Lines.Length > 6 Then
+                    txtF2_6.Text = Lines(6)
                 Else
                     txtF2_6.Text = ""
                 End If
                 s = GetValues(FData, "Field 3")
-                [iS] = s.Split(vbCrLf)
-                If [iS].Length > 0 Then
-                    f = [iS](0).ToUpper.Replace(" ", "")
+                Lines = s.Split(vbCrLf)
+                If Lines.Length > 0 Then
+                    f = Lines(0).ToUpper.Replace(" ", "")
                     chkField3.Checked = f.StartsWith("T")
                     chkAdvance3.Checked = f.IndexOf(",T") > 0
                     fParts = f.Split(",")
@@ -162,40 +162,40 @@ Partial Public Class Form1
                     chkAdvance3.Checked = False
                     Adv(3) = 0
                 End If
-                If [iS].Length > 1 Then
-                    txtF3_1.Text = [iS](1)
+                If Lines.Length > 1 Then
+                    txtF3_1.Text = Lines(1)
                 Else
                     txtF3_1.Text = ""
                 End If
-                If [iS].Length > 2 Then
-                    txtF3_2.Text = [iS](2)
+                If Lines.Length > 2 Then
+                    txtF3_2.Text = Lines(2)
                 Else
                     txtF3_2.Text = ""
                 End If
-                If [iS].Length > 3 Then
-                    txtF3_3.Text = [iS](3)
+                If Lines.Length > 3 Then
+                    txtF3_3.Text = Lines(3)
                 Else
                     txtF3_3.Text = ""
                 End If
-                If [iS].Length > 4 Then
-                    txtF3_4.Text = [iS](4)
+                If Lines.Length > 4 Then
+                    txtF3_4.Text = Lines(4)
                 Else
                     txtF3_4.Text = ""
                 End If
-                If [iS].Length > 5 Then
-                    txtF3_5.Text = [iS](5)
+                If Lines.Length > 5 Then
+                    txtF3_5.Text = Lines(5)
                 Else
                     txtF3_5.Text = ""
                 End If
-                If [iS].Length > 6 Then
-                    txtF3_6.Text = [iS](6)
+                If Lines.Length > 6 Then
+                    txtF3_6.Text = Lines(6)
                 Else
                     txtF3_6.Text = ""
                 End If
                 s = GetValues(FData, "Field 4")
-                [iS] = s.Split(vbCrLf)
-                If [iS].Length > 0 Then
-                    f = [iS](0).ToUpper.Replace(" ", "")
+                Lines = s.Split(vbCrLf)
+                If Lines.Length > 0 Then
+                    f = Lines(0).ToUpper.Replace(" ", "")
                     chkField4.Checked = f.StartsWith("T")
                     chkAdvance4.Checked = f.IndexOf(",T") > 0
                     fParts = f.Split(",")
@@ -209,40 +209,40 @@ Partial Public Class Form1
                     chkAdvance4.Checked = False
                     Adv(4) = 0
                 End If
-                If [iS].Length > 1 Then
-                    txtF4_1.Text = [iS](1)
+                If Lines.Length > 1 Then
+                    txtF4_1.Text = Lines(1)
                 Else
                     txtF4_1.Text = ""
                 End If
-                If [iS].Length > 2 Then
-                    txtF4_2.Text = [iS](2)
+                If Lines.Length > 2 Then
+                    txtF4_2.Text = Lines(2)
                 Else
                     txtF4_2.Text = ""
                 End If
-                If [iS].Length > 3 Then
-                    txtF4_3.Text = [iS](3)
+                If Lines.Length > 3 Then
+                    txtF4_3.Text = Lines(3)
                 Else
                     txtF4_3.Text = ""
                 End If
-                If [iS].Length > 4 Then
-                    txtF4_4.Text = [iS](4)
+                If Lines.Length > 4 Then
+                    txtF4_4.Text = Lines(4)
                 Else
                     txtF4_4.Text = ""
                 End If
-                If [iS].Length > 5 Then
-                    txtF4_5.Text = [iS](5)
+                If Lines.Length > 5 Then
+                    txtF4_5.Text = Lines(5)
                 Else
                     txtF4_5.Text = ""
                 End If
-                If [iS].Length > 6 Then
-                    txtF4_6.Text = [iS](6)
+                If Lines.Length > 6 Then
+                    txtF4_6.Text = Lines(6)
                 Else
                     txtF4_6.Text = ""
                 End If
                 s = GetValues(FData, "Field 5")
-                [iS] = s.Split(vbCrLf)
-                If [iS].Length > 0 Then
-                    f = [iS](0).ToUpper.Replace(" ", "")
+                Lines = s.Split(vbCrLf)
+                If Lines.Length > 0 Then
+                    f = Lines(0).ToUpper.Replace(" ", "")
                     chkField5.Checked = f.StartsWith("T")
                     chkAdvance5.Checked = f.IndexOf(",T") > 0
                     fParts = f.Split(",")
@@ -265,33 +265,33 @@ Partial Public Class Form1
                 chkAdvance4.Tag = Adv(4)
                 chkAdvance5.Tag = Adv(5)
                 SetAdvance()
-                If [iS].Length > 1 Then
-                    txtF5_1.Text = [iS](1)
+                If Lines.Length > 1 Then
+                    txtF5_1.Text = Lines(1)
                 Else
                     txtF5_1.Text = ""
                 End If
-                If [iS].Length > 2 Then
-                    txtF5_2.Text = [iS](2)
+                If Lines.Length > 2 Then
+                    txtF5_2.Text = Lines(2)
                 Else
                     txtF5_2.Text = ""
                 End If
-                If [iS].Length > 3 Then
-                    txtF5_3.Text = [iS](3)
+                If Lines.Length > 3 Then
+                    txtF5_3.Text = Lines(3)
                 Else
                     txtF5_3.Text = ""
                 End If
-                If [iS].Length > 4 Then
-                    txtF5_4.Text = [iS](4)
+                If Lines.Length > 4 Then
+                    txtF5_4.Text = Lines(4)
                 Else
                     txtF5_4.Text = ""
                 End If
-                If [iS].Length > 5 Then
-                    txtF5_5.Text = [iS](5)
+                If Lines.Length > 5 Then
+                    txtF5_5.Text = Lines(5)
                 Else
                     txtF5_5.Text = ""
                 End If
-                If [iS].Length > 6 Then
-                    txtF5_6.Text = [iS](6)
+                If Lines.Length > 6 Then
+                    txtF5_6.Text = Lines(6)
                 Else
                     txtF5_6.Text = ""
                 End If
