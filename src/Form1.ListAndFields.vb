@@ -22,8 +22,8 @@ Partial Public Class Form1
     tbttnHelp.Pushed = True 'click the help button.
 
     'Load RTF Help File
-    If File.Exists((Application.StartupPath & "\RenameHelp.rtf")) Then
-      rtfHelp.LoadFile((Application.StartupPath & "\RenameHelp.rtf"))
+    If File.Exists(Application.StartupPath & "\RenameHelp.rtf") Then
+      rtfHelp.LoadFile(Application.StartupPath & "\RenameHelp.rtf")
     End If
 
 
@@ -73,7 +73,7 @@ Partial Public Class Form1
       li = lvFiles.Items.Add(File)
 
       ' Files that can't be read or parsed are dropped from the list.
-      If Not LoadParams((MyPath & File), li) Then li.Remove()
+      If Not LoadParams(MyPath & File, li) Then li.Remove()
       File = Dir()
       ' DoEvents lets the form repaint during long listings; the toolbar and panel stay disabled
       ' so the user can't start another action meanwhile.
@@ -139,7 +139,7 @@ Partial Public Class Form1
   Private Function LoadFromDATFile(ByRef TraceData As String, ByRef NewItem As ListViewItem) As Boolean
 
     Dim chb As Byte
-    Dim i As Long
+    Dim i As Integer
     Dim KeyIndex As Integer
     Dim Descrambled As String
     Dim Lines() As String
@@ -149,13 +149,13 @@ Partial Public Class Form1
 
     ' begin decryption:  use key within the character-shifting loop
     For i = 0 To TraceData.Length - 1
-      chb = CByte(Asc(TraceData.Substring(CInt(i), 1)))
+      chb = CByte(Asc(TraceData.Substring(i, 1)))
 
       ' do not decrypt the header characters (0-13)
       If i > 13 Then
         ' Bytes from index 14 on are combined with the seven key bytes in turn, so byte 14 uses
         ' key(0), byte 20 uses key(6) and byte 21 uses key(0) again.
-        KeyIndex = CInt((i - 14) Mod 7)
+        KeyIndex = (i - 14) Mod 7
         chb = chb Xor key(KeyIndex)
       End If
 
@@ -169,11 +169,11 @@ Partial Public Class Form1
 
     ' Only data that starts with a double quote and GRAPH is listed; anything else returns False
     ' and its row is removed.
-    If (Descrambled.StartsWith("""GRAPH")) Then
+    If Descrambled.StartsWith("""GRAPH") Then
       Lines = Descrambled.Split(ControlChars.Cr)
 
       ' At least seven lines are needed to reach index 6.
-      If (Lines.Length > 6) Then
+      If Lines.Length > 6 Then
         ' Sub-items must be added in column order: time, title, subtitle.
         NewItem.SubItems.Add(DATTime(Lines(6)))
         NewItem.SubItems.Add(DATStrip(Lines(3)))
@@ -252,8 +252,8 @@ Partial Public Class Form1
                                     Optional ByVal Multiplier As Double = 1.0#, _
                                     Optional ByVal Units As String = "") As String
 
-    Dim i As Long
-    Dim j As Long
+    Dim i As Integer
+    Dim j As Integer
     Dim TempStr As String
     Dim TempDouble As Double
     Dim Output As String
@@ -274,10 +274,10 @@ Partial Public Class Form1
       ' as CR or LF, so "DATE=" is not taken from inside a longer name like "XDATE=". The search
       ' ignores case.
       Do While i > 1
-        If Mid(TraceData, CInt(i - 1), 1) < " " Then Exit Do 'Check first char
+        If Mid(TraceData, i - 1, 1) < " " Then Exit Do 'Check first char
 
         'If never find it, we'll end up at the start of the file and i will be zero
-        i = InStr(CInt(i + 1), TraceData, sPName & "=", CompareMethod.Text)
+        i = InStr(i + 1, TraceData, sPName & "=", CompareMethod.Text)
       Loop
 
       'OK, here we know i either >1 (found it) or =0 (failed to find it)
@@ -285,12 +285,12 @@ Partial Public Class Form1
         'So we found the Paraname. Now I want to find the data. The parameter data
         '  always ends with a CR. The extracted string will therefore be
         '  from (the first char after the "="); to (the char before the next CR).
-        i = InStr(CInt(i + 1), TraceData, "=", CompareMethod.Text) + 1
+        i = InStr(i + 1, TraceData, "=", CompareMethod.Text) + 1
         'If first char of data is start of file we go no further
-        j = InStr(CInt(i), TraceData, ControlChars.Cr)
+        j = InStr(i, TraceData, ControlChars.Cr)
         ' An empty value leaves TempStr unset, so the result is just the units, or "".
         If j > i Then
-          TempStr = Mid(TraceData, CInt(i), CInt(j - i)) 'Extracted string
+          TempStr = Mid(TraceData, i, j - i) 'Extracted string
           If IsNumeric(TempStr) Then 'Only apply resolution/multiplier if numeric
             TempDouble = Multiplier * Val(TempStr)
             TempStr = Format(TempDouble, "")
@@ -665,7 +665,7 @@ Partial Public Class Form1
 #Region "lvFiles"
   Private Sub lvFiles_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lvFiles.KeyPress
     ' when hit enter, go to next item.
-    If CStr(e.KeyChar) = ControlChars.Cr And tbttnManual.Pushed = True Then
+    If e.KeyChar = ControlChars.Cr And tbttnManual.Pushed Then
       Dim NewIdx As Integer
       ' The cursor moves on only if NextFile is True after the double-click handler returns.
       NextFile = False
@@ -687,7 +687,7 @@ Partial Public Class Form1
 
   Private Sub lvFiles_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvFiles.KeyDown
     ' To enable Delete Key
-    If (e.KeyCode = Keys.Delete) Then
+    If e.KeyCode = Keys.Delete Then
       DeleteFiles()
     End If
   End Sub
